@@ -1,0 +1,59 @@
+Imports System.Drawing, System.Runtime.InteropServices, System.IO, System.Security.Cryptography.AesCryptoServiceProvider
+
+
+Public Class Sound
+    Sub StartRecording()
+
+        Dim s As String
+        Dim l As String
+
+
+        ' Later commands reach the device only through the alias recsound, so this open must run
+        ' before record, save or close.
+        s = "open new Type waveaudio Alias recsound"
+        l = ""
+
+        mcisendstring(s, l, 0, 0)
+        l = "record recsound"
+        s = ""
+        mcisendstring(l, s, 0, 0)
+    End Sub
+
+
+    'save the recording
+    Sub StopSave(ByVal address As String)
+        Dim s As String
+        Dim l As String
+        Try
+            ' address is appended unquoted, so it must be a path without spaces.
+            l = "save recsound " & address
+            s = ""
+            mcisendstring(l, s, 0, 0)
+        Catch ex As Exception
+
+        End Try
+        ' Runs whether or not the save succeeded, releasing the alias so StartRecording can open
+        ' it again.
+        s = "close recsound"
+        l = ""
+        mcisendstring(s, l, 0, 0)
+        My.Computer.Audio.Stop()
+
+
+    End Sub
+    Sub cancel()
+        Dim s As String
+        Dim l As String
+        s = "close recsound"
+        l = ""
+        mcisendstring(s, l, 0, 0)
+        My.Computer.Audio.Stop()
+    End Sub
+    Sub Play(ByVal address As String)
+        My.Computer.Audio.Play(address, Microsoft.VisualBasic.AudioPlayMode.Background)
+    End Sub
+    Public Declare Function mcisendstring Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, _
+       ByVal lpstrReturnString As String, _
+       ByVal uReturnLength As Integer, _
+       ByVal hwndCallback As Integer) As Integer
+End Class
