@@ -81,6 +81,7 @@ Public Class Form1Tests
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
                                    t.Stop()
+                                   ' Mono's message box is a form that keeps its text in msgbox_text.
                                    Dim box = Application.OpenForms.Cast(Of Form)().Single(Function(f) f IsNot Form)
                                    message = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)
                                    box.Close()
