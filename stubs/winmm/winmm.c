@@ -66,8 +66,10 @@ unsigned mciSendStringA(const char *command, char *ret, unsigned len, int callba
         recording = 0;
         return 0;
     }
-    if (n < 2 || !*alias || strcasecmp(w[1], alias))
-        return n < 2 ? MCIERR_UNRECOGNIZED_COMMAND : MCIERR_INVALID_DEVICE_NAME;
+    if (n < 2)
+        return MCIERR_UNRECOGNIZED_COMMAND;
+    if (!*alias || strcasecmp(w[1], alias))
+        return MCIERR_INVALID_DEVICE_NAME;
     if (n == 2 && !strcasecmp(w[0], "record")) {
         clock_gettime(CLOCK_MONOTONIC, &started);
         recording = 1;
