@@ -18,20 +18,20 @@ Public Class Form1
             out.Text = "https://twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text)
         Else
             Dim l As String = "https://twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text)
-            ' Relies on the hidden browser's loaded page having elements with ids url,
-            ' shrink_button and url2; GetElementById returns Nothing when an id is absent, and the
-            ' call on it then throws.
-            Web.Document.GetElementById("url").SetAttribute("value", "twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text))
-            Web.Document.GetElementById("shrink_button").InvokeMember("click")
-            out.Text = Web.Document.GetElementById("url2").GetAttribute("value")
+            ' Uses the hidden browser's loaded page and its elements with ids url, shrink_button and
+            ' url2; before the page has loaded, or where an id is absent, the call is skipped and out
+            ' gets the long link l.
+            Web.Document?.GetElementById("url")?.SetAttribute("value", "twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text))
+            Web.Document?.GetElementById("shrink_button")?.InvokeMember("click")
+            out.Text = If(Web.Document?.GetElementById("url2")?.GetAttribute("value"), l)
         End If
         If AdobeCheck1.CheckedState = False Then
             out.Text = "https://twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text)
         Else
             Dim l As String = "https://twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text)
-            Web.Document.GetElementById("url").SetAttribute("value", "twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text))
-            Web.Document.GetElementById("shrink_button").InvokeMember("click")
-            out.Text = Web.Document.GetElementById("url2").GetAttribute("value")
+            Web.Document?.GetElementById("url")?.SetAttribute("value", "twitter.com/intent/tweet?text=" + Uri.EscapeDataString(tweet.Text))
+            Web.Document?.GetElementById("shrink_button")?.InvokeMember("click")
+            out.Text = If(Web.Document?.GetElementById("url2")?.GetAttribute("value"), l)
         End If
     End Sub
 
@@ -41,10 +41,10 @@ Public Class Form1
     End Sub
 
     Private Sub AdobeButton5_Click(sender As Object, e As EventArgs) Handles AdobeButton5.Click
-        ' out must hold text here, because Clipboard.SetText rejects an empty string.
+        ' Clipboard.SetText rejects an empty string, so an empty output leaves the clipboard cleared.
         Clipboard.Clear()
         Dim p As String = out.Text
-        Clipboard.SetText(p)
+        If p <> "" Then Clipboard.SetText(p)
         MsgBox("Output Copied To Clip Board", MsgBoxStyle.Information)
     End Sub
 

@@ -52,6 +52,11 @@ Public Class Form1Tests
         Form.tweet.Text = "#1"
         Click(Form.AdobeButton3)
         Assert.Equal("https://twitter.com/intent/tweet?text=%231", Form.out.Text)
+        ' With Shorten Link checked and no page loaded, as under Mono, Output gets the long link.
+        Click(Form.AdobeCheck1)
+        Form.tweet.Text = "short"
+        Click(Form.AdobeButton3)
+        Assert.Equal("https://twitter.com/intent/tweet?text=short", Form.out.Text)
     End Sub
 
     <Fact>
@@ -80,17 +85,21 @@ Public Class Form1Tests
         Dim message As String = Nothing
         Using t As New Timer With {.Interval = 200}
             AddHandler t.Tick, Sub()
-                                   t.Stop()
                                    ' Mono's message box is a form that keeps its text in msgbox_text.
-                                   Dim box = Application.OpenForms.Cast(Of Form)().Single(Function(f) f IsNot Form)
+                                   Dim box = Application.OpenForms.Cast(Of Form)().SingleOrDefault(Function(f) f IsNot Form)
+                                   If box Is Nothing Then Return
                                    message = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)
                                    box.Close()
                                End Sub
             t.Start()
             Click(Form.AdobeButton5)
+            Assert.Equal("Output Copied To Clip Board", message)
+            Assert.Equal(Form.out.Text, Clipboard.GetText())
+            ' After Reset Fields the output is empty, and copying it clears the clipboard.
+            Click(Form.AdobeButton4)
+            Click(Form.AdobeButton5)
+            Assert.Equal("", Clipboard.GetText())
         End Using
-        Assert.Equal("Output Copied To Clip Board", message)
-        Assert.Equal(Form.out.Text, Clipboard.GetText())
     End Sub
 
     <Fact>
