@@ -25,15 +25,15 @@ Public Class Sound
         Dim s As String
         Dim l As String
         Try
-            ' address is appended unquoted, so it must be a path without spaces.
-            l = "save recsound " & address
+            ' address is quoted, so a path with spaces stays one argument.
+            l = "save recsound """ & address & """"
             s = ""
-            mcisendstring(l, s, 0, 0)
+            If mcisendstring(l, s, 0, 0) <> 0 Then Throw New IOException("The recording could not be saved to " & address)
         Catch ex As Exception
-
+            ' The recording stays open for another StopSave or a cancel.
+            Throw
         End Try
-        ' Runs whether or not the save succeeded, releasing the alias so StartRecording can open
-        ' it again.
+        ' Runs once the save succeeded, releasing the alias so StartRecording can open it again.
         s = "close recsound"
         l = ""
         mcisendstring(s, l, 0, 0)

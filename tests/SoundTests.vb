@@ -23,6 +23,13 @@ Public Class SoundTests
         Dim longer As Integer = Record(Temp("longer.wav"), 600)
         Assert.InRange(shorter, 2205, 2205 + 5512)
         Assert.InRange(longer, 6615, 6615 + 5512)
+
+        ' A save that fails throws, and keeps the recording for a save elsewhere; a path may hold spaces.
+        Dim s As New Sound()
+        s.StartRecording()
+        Assert.Throws(Of IO.IOException)(Sub() s.StopSave(Temp("no such folder/take.wav")))
+        s.StopSave(Temp("kept take.wav"))
+        Assert.True(IO.File.Exists(Temp("kept take.wav")))
     End Sub
 
     <Fact>

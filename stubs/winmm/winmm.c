@@ -2,6 +2,7 @@
  * Mono loads this library, built as libwinmm.so beside the program, for Lib "winmm.dll".
  * It exports mciSendStringA alone and answers the commands that Sound sends, one device at a time:
  *   open new Type waveaudio Alias A, record A, save A PATH, close A
+ * A word in double quotes, such as a PATH with spaces, may hold spaces.
  * There is no microphone: save writes a PCM WAV file at PATH (mono, 8-bit, 11025 Hz) holding
  * silence for the time between record and save. An alias that is not open, or a command it does
  * not know, returns a nonzero MCI error code and writes nothing. */
@@ -53,10 +54,32 @@ static unsigned save(const char *path)
     return fclose(f) ? MCIERR_FILE_NOT_SAVED : 0;
 }
 
+/* Splits c into at most six words of at most 1023 characters, and gives how many it found. */
+static int split(const char *c, char w[6][1024])
+{
+    int n = 0;
+    while (n < 6) {
+        size_t k = 0;
+        int quoted;
+        while (*c == ' ')
+            c++;
+        if (!*c)
+            break;
+        if ((quoted = *c == '"'))
+            c++;
+        while (*c && *c != (quoted ? '"' : ' ') && k < 1023)
+            w[n][k++] = *c++;
+        if (quoted && *c == '"')
+            c++;
+        w[n++][k] = 0;
+    }
+    return n;
+}
+
 unsigned mciSendStringA(const char *command, char *ret, unsigned len, int callback)
 {
     char w[6][1024];
-    int n = sscanf(command, "%1023s %1023s %1023s %1023s %1023s %1023s", w[0], w[1], w[2], w[3], w[4], w[5]);
+    int n = split(command, w);
     (void)ret; (void)len; (void)callback;
     if (n == 6 && !strcasecmp(w[0], "open") && !strcasecmp(w[1], "new") && !strcasecmp(w[2], "type")
         && !strcasecmp(w[3], "waveaudio") && !strcasecmp(w[4], "alias")) {
