@@ -1,52 +1,33 @@
-Imports System.Drawing, System.Runtime.InteropServices, System.IO, System.Security.Cryptography.AesCryptoServiceProvider
+Imports System.IO
 
 
 Public Class Sound
     Sub StartRecording()
 
-        Dim s As String
-        Dim l As String
-
-
         ' Later commands reach the device only through the alias recsound, so this open must run
         ' before record, save or close.
-        s = "open new Type waveaudio Alias recsound"
-        l = ""
-
-        mcisendstring(s, l, 0, 0)
-        l = "record recsound"
-        s = ""
-        mcisendstring(l, s, 0, 0)
+        mcisendstring("open new Type waveaudio Alias recsound", "", 0, 0)
+        mcisendstring("record recsound", "", 0, 0)
     End Sub
 
 
     'save the recording
     Sub StopSave(ByVal address As String)
-        Dim s As String
-        Dim l As String
         Try
             ' address is quoted, so a path with spaces stays one argument.
-            l = "save recsound """ & address & """"
-            s = ""
-            If mcisendstring(l, s, 0, 0) <> 0 Then Throw New IOException("The recording could not be saved to " & address)
+            If mcisendstring("save recsound """ & address & """", "", 0, 0) <> 0 Then Throw New IOException("The recording could not be saved to " & address)
         Catch ex As Exception
             ' The recording stays open for another StopSave or a cancel.
             Throw
         End Try
         ' Runs once the save succeeded, releasing the alias so StartRecording can open it again.
-        s = "close recsound"
-        l = ""
-        mcisendstring(s, l, 0, 0)
+        mcisendstring("close recsound", "", 0, 0)
         My.Computer.Audio.Stop()
 
 
     End Sub
     Sub cancel()
-        Dim s As String
-        Dim l As String
-        s = "close recsound"
-        l = ""
-        mcisendstring(s, l, 0, 0)
+        mcisendstring("close recsound", "", 0, 0)
         My.Computer.Audio.Stop()
     End Sub
     Sub Play(ByVal address As String)
