@@ -1,4 +1,3 @@
-Imports System.Security.AccessControl, System.Drawing.Imaging, system.Drawing, System.Runtime.InteropServices
 Public Class Form1
 
     Private Sub AdobeButton1_Click(sender As Object, e As EventArgs) Handles AdobeButton1.Click
@@ -56,7 +55,7 @@ Public Class Form1
         Dim lenny As Integer = tweet.TextLength
         ' 200 matches tweet.MaxLength, so this counts characters left; 185 typed leaves 15, shown
         ' in red because it is 20 or fewer.
-        FmTlabel4.Text = 200 - lenny
+        FmTlabel4.Text = tweet.MaxLength - lenny
         If FmTlabel4.Text <= 20 Then
             FmTlabel4.ForeColor = Color.Red
         Else
